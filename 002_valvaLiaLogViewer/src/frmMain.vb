@@ -6,7 +6,7 @@ Public Class frmMain
 
         ' Falls back to a bare file name, which resolves against the current working directory.
         ' The same file is used by Refresh, Clear and Print.
-        fileName = GetSetting(My.Application.Info.AssemblyName, "DataSettings", "LogPath", "valvaLia.log")
+        fileName = GetSetting("valvaLia", "DataSettings", "LogPath", "valvaLia.log")
 
         Try
             RTB.LoadFile(fileName, RichTextBoxStreamType.PlainText)
