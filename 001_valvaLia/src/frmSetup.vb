@@ -74,7 +74,7 @@ Public Class frmSetup
 		txtDestination.Text = Nothing
     End Sub
 
-    Private Sub tbMove_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbMove.Scroll
+    Public Sub tbMove_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbMove.Scroll
 		' The value is in milliseconds, 1000 to 20000; 5000 shows as "5".
 		lblMove.Text = "(" + (tbMove.Value / 1000).ToString + My.Resources.strTimeValue.ToString() + ")"
     End Sub
