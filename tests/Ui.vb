@@ -35,6 +35,8 @@ Module Ui
         Catch ex As ArgumentException
         End Try
         Registration.PurchaseService.registered = False
+        ' Closed windows go once their messages are handled.
+        Pump(100)
     End Sub
 
     ' Raises the control's event as a user's click does, without showing its form: closing a shown
