@@ -82,20 +82,23 @@ Public Class ScreenSaverTests
         SaveSetting("valvaLia", "Display", "MoveRate", "20000")
         Dim program As Process = Process.Start("mono", "'" + Path.Combine(TestContext.CurrentContext.TestDirectory, "valvaLia.exe") + "' /s")
         Try
-            Threading.Thread.Sleep(5000)
             ' X sends the keys to the window under the pointer: the screen saver's own corner.
             Dim corner As Point = Nothing
-            Dim largest As Integer = 0
-            For Each id As String In output("xdotool", "search --onlyvisible --name """"").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
-                Dim geometry As Dictionary(Of String, Integer) = output("xdotool", "getwindowgeometry --shell " + id).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).ToDictionary(Function(line) line.Split("="c)(0), Function(line) CInt(line.Split("="c)(1)))
-                If geometry("X") + geometry("Y") > 0 AndAlso geometry("WIDTH") * geometry("HEIGHT") > largest Then
-                    largest = geometry("WIDTH") * geometry("HEIGHT")
-                    corner = New Point(geometry("X") + 5, geometry("Y") + 5)
-                End If
-            Next
+            WaitUntil(Function()
+                          Dim largest As Integer = 0
+                          For Each id As String In output("xdotool", "search --onlyvisible --name """"").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                              Dim geometry As Dictionary(Of String, Integer) = output("xdotool", "getwindowgeometry --shell " + id).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).ToDictionary(Function(line) line.Split("="c)(0), Function(line) CInt(line.Split("="c)(1)))
+                              If geometry("X") + geometry("Y") > 0 AndAlso geometry("WIDTH") * geometry("HEIGHT") > largest Then
+                                  largest = geometry("WIDTH") * geometry("HEIGHT")
+                                  corner = New Point(geometry("X") + 5, geometry("Y") + 5)
+                              End If
+                          Next
+                          Return largest > 0
+                      End Function)
+            Threading.Thread.Sleep(1000)
             output("xdotool", "mousemove " + corner.X.ToString + " " + corner.Y.ToString + " key x")
             ' Return answers Yes to the question whether to view the log.
-            Threading.Thread.Sleep(2000)
+            Threading.Thread.Sleep(3000)
             output("xdotool", "key Return")
 
             Assert.That(program.WaitForExit(20000), [Is].True)
