@@ -106,9 +106,10 @@ Namespace FileIO
         Public Sub StopCopy(ByVal reason As String)
             stopRequested = True
             If copyThread IsNot Nothing Then copyThread.Join()
-            writeLog("Copy stopped: " + reason)
             copyStatusValue = CopyStatus.operationFinished
-            updateStatus("Copy stopped: " + reason)
+            Dim text As String = "Copy stopped: " + reason
+            writeLog(text)
+            updateStatus(text)
         End Sub
 
         ' Appends this run's log to the file.
