@@ -14,6 +14,9 @@ Public Class ScreenSaverTests
 
     <Test>
     Public Sub ScreenSaverCopiesTheFirstEntryWithTheTokensReplacedAndMovesItsPanel()
+        ' With no entries there is nothing to start.
+        Saver.launchBackup(0)
+
         Dim source As String = FolderWith("a.txt", "sub/b.txt")
         Dim destination As String = NewFolder()
         Setup.lstDir.Items.Add(source + "\, " + destination + "\%date%\%weekday%\%month%\")

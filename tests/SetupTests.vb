@@ -71,6 +71,12 @@ Public Class SetupTests
         Setup.radioNothing.Checked = True
         Assert.That(Setup.txtDestination.Text, [Is].EqualTo(destination + "\"))
         Setup.radioMonth.Checked = True
+        ' A cancelled browse keeps both boxes and the option.
+        Answer({"Cancel"})
+        Click(Setup.cmdBrowseSource)
+        Answer({"Cancel"})
+        Click(Setup.cmdBrowseDestination)
+        Assert.That(Setup.txtSource.Text + " " + Setup.txtDestination.Text, [Is].EqualTo(source + "\ " + destination + "\%month%\"))
 
         ' In demo mode the notice shows first.
         Dim notices As List(Of String) = Answer({"OK"})
@@ -140,6 +146,19 @@ Public Class SetupTests
         Click(Setup.lstDir, "OnDoubleClick")
 
         Assert.That(Setup.lstDir.Items(0), [Is].EqualTo("/0\, /x\"))
+
+        ' With no entry selected, Edit does nothing.
+        Setup.lstDir.SelectedIndex = -1
+        Click(Setup.cmdEdit)
+
+        ' In the edit dialog too, a cancelled browse keeps the folders and the option.
+        Dim editor As valvaLia.frmedit = valvaLia.My.MyProject.Forms.frmedit
+        editor.loadData("/1\", "/y\%date%\", 1)
+        Answer({"Cancel"})
+        Click(editor.cmdBrowseSource)
+        Answer({"Cancel"})
+        Click(editor.cmdBrowseDestination)
+        Assert.That(editor.txtSource.Text + " " + editor.txtDestination.Text, [Is].EqualTo("/1\ /y\%date%\"))
     End Sub
 
     <Test>

@@ -63,13 +63,16 @@ Public Class frmMain
 
     Public Sub launchBackup(ByVal index As Integer)
 
+        ' With no entries there is nothing to copy, and the screen saver just shows.
+        If frmSetup.lstDir.Items.Count = 0 Then Exit Sub
+
         ' SelectedIndex records which entry is being copied; UI_OnStatusUpdate reads it to pick
         ' the next entry or detect the last one.
         frmSetup.lstDir.SelectedIndex = index
 
-        ' Each list item holds "source, destination"; element 0 is the source and element 1 the
-        ' destination.
-        Dim splitStr As Array = Split(frmSetup.lstDir.SelectedItem, ", ")
+        ' Each list item holds "source, destination", the source ending in "\"; split at the first
+        ' "\, ", element 0 is the source without that "\" and element 1 the destination.
+        Dim splitStr As Array = Split(frmSetup.lstDir.SelectedItem, "\, ", 2)
 
         Dim strDestination As String = splitStr(1).ToString
 
@@ -86,7 +89,7 @@ Public Class frmMain
             ' Operation numbers are 1-based, one per list entry.
             If demoVersion = False Then UI.Operation = frmSetup.lstDir.SelectedIndex + 1 'Get operation
 
-            UI.FileSource = splitStr(0).ToString
+            UI.FileSource = splitStr(0).ToString + "\"
 
             UI.FileDestination = strDestination
 

@@ -42,7 +42,7 @@ Public Class frmSetup
     Private Sub cmdBrowseSource_Click( _
         ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles cmdBrowseSource.Click
-        FBD.ShowDialog()
+        If FBD.ShowDialog() <> DialogResult.OK Then Exit Sub
         If FBD.SelectedPath <> Nothing Then
             txtSource.Text = FBD.SelectedPath.ToString
         End If
@@ -51,7 +51,7 @@ Public Class frmSetup
     Private Sub cmdBrowseDestination_Click( _
         ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles cmdBrowseDestination.Click
-        FBD.ShowDialog()
+        If FBD.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' This resets the option, so the newly browsed path starts without a token.
         radioNothing.Checked = True
         If FBD.SelectedPath <> Nothing Then
@@ -87,7 +87,8 @@ Public Class frmSetup
 		' Either box holding only "", or "\" left behind by a clear, blocks the add.
 		If txtSource.Text = "\" Or txtDestination.Text = "" Then Exit Sub
 		If txtSource.Text = "" Or txtDestination.Text = "\" Then Exit Sub
-		' Entries are stored as "source, destination". cmdEdit splits on that ", ".
+		' Entries are stored as "source, destination". The source ends in "\", so cmdEdit splits at
+		' the first "\, ".
 		lstDir.Items.Add(Trim(txtSource.Text) + ", " + Trim(txtDestination.Text))
 	End Sub
 
@@ -125,10 +126,11 @@ Public Class frmSetup
 
 	Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
 		Dim Items As Array
-		' This needs a selected entry containing ", ". A path with ", " in it splits into extra
-		' parts, and only the first two are passed on.
-		Items = Split(lstDir.SelectedItem, ", ")
-		frmEdit.loadData(Items(0), Items(1), lstDir.SelectedIndex)
+		' With no entry selected there is nothing to edit. Splitting at the first "\, " keeps a ", "
+		' inside either path whole, and the source gets its "\" back.
+		If lstDir.SelectedIndex = -1 Then Exit Sub
+		Items = Split(lstDir.SelectedItem, "\, ", 2)
+		frmEdit.loadData(Items(0) + "\", Items(1), lstDir.SelectedIndex)
 		frmEdit.ShowDialog()
 	End Sub
    

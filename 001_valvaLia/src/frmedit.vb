@@ -46,14 +46,14 @@ Public Class frmedit
     End Sub
 
     Private Sub cmdBrowseSource_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdBrowseSource.Click
-        FBD.ShowDialog()
+        If FBD.ShowDialog() <> DialogResult.OK Then Exit Sub
         If Not FBD.SelectedPath = Nothing Then
             txtSource.Text = FBD.SelectedPath.ToString
         End If
     End Sub
 
     Private Sub cmdBrowseDestination_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdBrowseDestination.Click
-        FBD.ShowDialog()
+        If FBD.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' This runs before the new path is set, so tokens are stripped from the old text and the
         ' new folder starts with none.
         radioNothing.Checked = True
