@@ -72,6 +72,12 @@ Public Class LogViewerTests
         Click(viewer.lblSave)
 
         Assert.That(File.ReadAllText(target), [Is].EqualTo("saved"))
+
+        ' A cancelled save leaves the file that the last one wrote.
+        viewer.RTB.Text = "changed"
+        Answer({"Cancel"})
+        Click(viewer.lblSave)
+        Assert.That(File.ReadAllText(target), [Is].EqualTo("saved"))
     End Sub
 
     <Test>

@@ -55,10 +55,9 @@ Public Class frmMain
     End Sub
 
     Private Sub lblSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblSave.Click
-        ' Get the file name and path
-        SFD.ShowDialog()
+        ' Get the file name and path. A cancel writes nothing, though an earlier save left FileName set.
+        If SFD.ShowDialog() <> DialogResult.OK Then Exit Sub
 
-        ' Cancelling the dialog on first use leaves FileName empty, so nothing is written.
         If Not SFD.FileName = Nothing Then
             Try
                 RTB.SaveFile(SFD.FileName, RichTextBoxStreamType.PlainText)
