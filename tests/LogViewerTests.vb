@@ -117,7 +117,7 @@ Public Class LogViewerTests
             Assert.That(viewer.TaskFrame3.Visible, [Is].True)
 
             Dim answered As List(Of String) = Answer({"Yes", "OK"})
-            Click(viewer.cmdDraraLix)
+            Click(viewer.cmdSendReport)
 
             Assert.That(answered, [Is].EqualTo({"Reporting Service", "Reporting Service"}))
             Assert.That(File.ReadAllText(Directory.GetFiles(received).Single), [Is].EqualTo("reported" + vbLf))

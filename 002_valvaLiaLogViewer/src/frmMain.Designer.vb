@@ -35,7 +35,7 @@ Partial Class frmMain
         Me.Label1 = New System.Windows.Forms.Label
         Me.TaskFrame3 = New VbPowerPack.TaskFrame
         Me.Label5 = New System.Windows.Forms.Label
-        Me.cmdDraraLix = New System.Windows.Forms.Button
+        Me.cmdSendReport = New System.Windows.Forms.Button
         Me.SFD = New System.Windows.Forms.SaveFileDialog
         Me.PrintDocument = New System.Drawing.Printing.PrintDocument
         Me.Label2 = New System.Windows.Forms.Label
@@ -209,7 +209,7 @@ Partial Class frmMain
         Me.TaskFrame3.CaptionBlend = New VbPowerPack.BlendFill(VbPowerPack.BlendStyle.Horizontal, System.Drawing.SystemColors.Window, System.Drawing.Color.FromArgb(CType(CType(139, Byte), Integer), CType(CType(201, Byte), Integer), CType(CType(255, Byte), Integer)))
         Me.TaskFrame3.CaptionHighlightColor = System.Drawing.SystemColors.ActiveCaption
         Me.TaskFrame3.Controls.Add(Me.Label5)
-        Me.TaskFrame3.Controls.Add(Me.cmdDraraLix)
+        Me.TaskFrame3.Controls.Add(Me.cmdSendReport)
         Me.TaskFrame3.IsExpanded = False
         Me.TaskFrame3.Location = New System.Drawing.Point(12, 302)
         Me.TaskFrame3.Name = "TaskFrame3"
@@ -227,14 +227,14 @@ Partial Class frmMain
         Me.Label5.Text = "Clicking the button will send a copy of your log file to Northwind Tools for " & _
             "error diagnosis."
         '
-        'cmdDraraLix
+        'cmdSendReport
         '
-        Me.cmdDraraLix.Location = New System.Drawing.Point(15, 74)
-        Me.cmdDraraLix.Name = "cmdDraraLix"
-        Me.cmdDraraLix.Size = New System.Drawing.Size(132, 23)
-        Me.cmdDraraLix.TabIndex = 0
-        Me.cmdDraraLix.Text = "Send Report"
-        Me.cmdDraraLix.UseVisualStyleBackColor = True
+        Me.cmdSendReport.Location = New System.Drawing.Point(15, 74)
+        Me.cmdSendReport.Name = "cmdSendReport"
+        Me.cmdSendReport.Size = New System.Drawing.Size(132, 23)
+        Me.cmdSendReport.TabIndex = 0
+        Me.cmdSendReport.Text = "Send Report"
+        Me.cmdSendReport.UseVisualStyleBackColor = True
         '
         'SFD
         '
@@ -319,6 +319,6 @@ Partial Class frmMain
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents TaskFrame3 As VbPowerPack.TaskFrame
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents cmdDraraLix As System.Windows.Forms.Button
+    Friend WithEvents cmdSendReport As System.Windows.Forms.Button
 
 End Class

@@ -117,7 +117,7 @@ Public Class frmMain
         End Try
     End Sub
 
-    Private Sub cmdDraraLix_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdDraraLix.Click
+    Private Sub cmdSendReport_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdSendReport.Click
         Dim iResult As Integer = MsgBox("Note: you are about to send your log file to Northwind Tools for analysis." + vbNewLine +
                                         "Are you sure you wish to continue?", MsgBoxStyle.YesNo, "Reporting Service")
 
