@@ -26,7 +26,7 @@ Partial Class frmedit
 		Me.radioNothing = New System.Windows.Forms.RadioButton()
 		Me.radioWeekday = New System.Windows.Forms.RadioButton()
 		Me.radioDate = New System.Windows.Forms.RadioButton()
-		Me.cmdClear = New System.Windows.Forms.Button()
+		Me.cmdCancel = New System.Windows.Forms.Button()
 		Me.cmdSave = New System.Windows.Forms.Button()
 		Me.Label4 = New System.Windows.Forms.Label()
 		Me.Label3 = New System.Windows.Forms.Label()
@@ -42,7 +42,7 @@ Partial Class frmedit
 		'GroupBox1
 		'
 		Me.GroupBox1.Controls.Add(Me.GroupBox5)
-		Me.GroupBox1.Controls.Add(Me.cmdClear)
+		Me.GroupBox1.Controls.Add(Me.cmdCancel)
 		Me.GroupBox1.Controls.Add(Me.cmdSave)
 		Me.GroupBox1.Controls.Add(Me.Label4)
 		Me.GroupBox1.Controls.Add(Me.Label3)
@@ -112,15 +112,15 @@ Partial Class frmedit
 		Me.radioDate.Text = "Date"
 		Me.radioDate.UseVisualStyleBackColor = True
 		'
-		'cmdClear
+		'cmdCancel
 		'
-		Me.cmdClear.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-		Me.cmdClear.Location = New System.Drawing.Point(444, 107)
-		Me.cmdClear.Name = "cmdClear"
-		Me.cmdClear.Size = New System.Drawing.Size(64, 23)
-		Me.cmdClear.TabIndex = 12
-		Me.cmdClear.Text = "&Cancel"
-		Me.cmdClear.UseVisualStyleBackColor = True
+		Me.cmdCancel.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+		Me.cmdCancel.Location = New System.Drawing.Point(444, 107)
+		Me.cmdCancel.Name = "cmdCancel"
+		Me.cmdCancel.Size = New System.Drawing.Size(64, 23)
+		Me.cmdCancel.TabIndex = 12
+		Me.cmdCancel.Text = "&Cancel"
+		Me.cmdCancel.UseVisualStyleBackColor = True
 		'
 		'cmdSave
 		'
@@ -209,7 +209,7 @@ Partial Class frmedit
 
 	End Sub
 	Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-	Friend WithEvents cmdClear As System.Windows.Forms.Button
+	Friend WithEvents cmdCancel As System.Windows.Forms.Button
 	Friend WithEvents cmdSave As System.Windows.Forms.Button
 	Friend WithEvents Label4 As System.Windows.Forms.Label
 	Friend WithEvents Label3 As System.Windows.Forms.Label
