@@ -109,7 +109,7 @@ Public Class frmMain
 
         ' Cancelling keeps the form up while the copy is stopped, the log is saved and the message
         ' box is shown; the End below then ends the process anyway.
-        e.Cancel = 1 'delay closing of form.
+        e.Cancel = True 'delay closing of form.
 
         'remove keyboard hooks
         Keyboard.UnhookKeyboard()
@@ -121,10 +121,7 @@ Public Class frmMain
 
         If UI.HasErrors Then
             showCursors()
-            Dim strCmd As String = MsgBox(My.Resources.strErrorLog, MsgBoxStyle.YesNo, "LORRELIA")
-            ' The MsgBox result becomes its number when stored in a String, and "6" is the value
-            ' of Yes.
-            If strCmd = "6" Then loadLogViewer()
+            If MsgBox(My.Resources.strErrorLog, MsgBoxStyle.YesNo, "LORRELIA") = MsgBoxResult.Yes Then loadLogViewer()
         End If
 
         End
@@ -236,7 +233,7 @@ Public Class frmMain
     Private Sub timerLaunch_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerLaunch.Tick
 
         ' Disabled first so a failed launch is not retried on every tick.
-        timerLaunch.Enabled = 0
+        timerLaunch.Enabled = False
 
         'Execute screen saver
         Try

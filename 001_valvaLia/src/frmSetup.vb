@@ -44,7 +44,7 @@ Public Class frmSetup
         Handles cmdBrowseSource.Click
         If FBD.ShowDialog() <> DialogResult.OK Then Exit Sub
         If FBD.SelectedPath <> Nothing Then
-            txtSource.Text = FBD.SelectedPath.ToString
+            txtSource.Text = FBD.SelectedPath
         End If
     End Sub
 
@@ -55,7 +55,7 @@ Public Class frmSetup
         ' This resets the option, so the newly browsed path starts without a token.
         radioNothing.Checked = True
         If FBD.SelectedPath <> Nothing Then
-            txtDestination.Text = FBD.SelectedPath.ToString
+            txtDestination.Text = FBD.SelectedPath
         End If
     End Sub
 
@@ -76,13 +76,13 @@ Public Class frmSetup
 
     Public Sub tbMove_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbMove.Scroll
 		' The value is in milliseconds, 1000 to 20000; 5000 shows as "5".
-		lblMove.Text = "(" + (tbMove.Value / 1000).ToString + My.Resources.strTimeValue.ToString() + ")"
+		lblMove.Text = "(" + (tbMove.Value / 1000).ToString + My.Resources.strTimeValue + ")"
     End Sub
 
 	Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
 		' The message does not stop the add; the entry is still added below it.
 		If frmMain.demoVersion = True Then
-			MsgBox(My.Resources.strDemoVersion.ToString, MsgBoxStyle.Exclamation, Text)
+			MsgBox(My.Resources.strDemoVersion, MsgBoxStyle.Exclamation, Text)
 		End If
 		' Either box holding only "", or "\" left behind by a clear, blocks the add.
 		If txtSource.Text = "\" Or txtDestination.Text = "" Then Exit Sub
@@ -93,12 +93,11 @@ Public Class frmSetup
 	End Sub
 
     Private Sub cmdRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRemove.Click
-        Dim confirm As String
-        confirm = MsgBox(My.Resources.strConfirmRemove.ToString(), MsgBoxStyle.YesNo, Text)
+        Dim confirm As MsgBoxResult
+        confirm = MsgBox(My.Resources.strConfirmRemove, MsgBoxStyle.YesNo, Text)
         Dim i As Integer
         i = lstDir.SelectedIndex
-        ' MsgBox returns MsgBoxResult, and as a String Yes becomes "6".
-        If confirm = "6" Then
+        If confirm = MsgBoxResult.Yes Then
             Dim confirmList As New ArrayList
             Dim intCtr As Integer
             Dim intShort As Integer
@@ -137,7 +136,7 @@ Public Class frmSetup
     Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
         Dim url As New Process
 		url.StartInfo.FileName = "explorer.exe"
-		url.StartInfo.Arguments = My.Resources.urlHelp.ToString
+		url.StartInfo.Arguments = My.Resources.urlHelp
         url.Start()
     End Sub
 
@@ -165,7 +164,7 @@ Public Class frmSetup
     Private Sub cmdUpgrade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpgrade.Click
         Dim url As New Process
 		url.StartInfo.FileName = "explorer.exe"
-		url.StartInfo.Arguments = My.Resources.urlUpgrade.ToString
+		url.StartInfo.Arguments = My.Resources.urlUpgrade
         url.Start()
     End Sub
 

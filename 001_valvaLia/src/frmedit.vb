@@ -48,7 +48,7 @@ Public Class frmedit
     Private Sub cmdBrowseSource_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdBrowseSource.Click
         If FBD.ShowDialog() <> DialogResult.OK Then Exit Sub
         If Not FBD.SelectedPath = Nothing Then
-            txtSource.Text = FBD.SelectedPath.ToString
+            txtSource.Text = FBD.SelectedPath
         End If
     End Sub
 
@@ -58,7 +58,7 @@ Public Class frmedit
         ' new folder starts with none.
         radioNothing.Checked = True
         If Not FBD.SelectedPath = Nothing Then
-            txtDestination.Text = FBD.SelectedPath.ToString
+            txtDestination.Text = FBD.SelectedPath
         End If
     End Sub
 

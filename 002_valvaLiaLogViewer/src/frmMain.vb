@@ -11,7 +11,7 @@ Public Class frmMain
         Try
             RTB.LoadFile(fileName, RichTextBoxStreamType.PlainText)
         Catch ex As Exception
-            MessageBox.Show(My.Resources.exNoLog.ToString, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(My.Resources.exNoLog, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
 
@@ -62,7 +62,7 @@ Public Class frmMain
             Try
                 RTB.SaveFile(SFD.FileName, RichTextBoxStreamType.PlainText)
             Catch ex As Exception
-                MessageBox.Show(ex.Message.ToString, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End Try
         End If
     End Sub
@@ -73,7 +73,7 @@ Public Class frmMain
         Try
             RTB.LoadFile(fileName, RichTextBoxStreamType.PlainText)
         Catch ex As Exception
-            MessageBox.Show(My.Resources.exNoLog.ToString, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(My.Resources.exNoLog, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
     End Sub
@@ -88,14 +88,14 @@ Public Class frmMain
             PrintLine(1, "Log Cleared: " + Date.Now.ToString)
             FileClose(1)
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
         ' Re-Load the file
         Try
             RTB.LoadFile(fileName, RichTextBoxStreamType.PlainText)
         Catch ex As Exception
-            MessageBox.Show(My.Resources.exNoLog.ToString, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(My.Resources.exNoLog, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 
